@@ -1,0 +1,43 @@
+Public Class Form_BROWSEINI
+
+    Public strIniFilePath As String
+    Public SelectChannelNo As Integer
+
+    Private Sub ButtonBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowse.Click
+
+        Me.OpenFileDialog1.Filter = "iniファイル(*.ini;)|*.ini;"
+        Me.OpenFileDialog1.DefaultExt = "*.INI"
+        Me.OpenFileDialog1.ShowDialog()
+
+        If Me.OpenFileDialog1.FileNames.Length > 0 Then
+            Me.TextBoxPath.Text = Me.OpenFileDialog1.FileName
+        End If
+
+    End Sub
+
+    Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
+
+        Me.strIniFilePath = Me.TextBoxPath.Text
+
+        If Me.RadioButtonCH0.Checked Then
+            ' Each button's TabIndex is used as the channel number, so TabIndex 0 to 3 must keep
+            ' matching channels 0 to 3.
+            Me.SelectChannelNo = Me.RadioButtonCH0.TabIndex
+        ElseIf Me.RadioButtonCH1.Checked Then
+            Me.SelectChannelNo = Me.RadioButtonCH1.TabIndex
+        ElseIf Me.RadioButtonCH2.Checked Then
+            Me.SelectChannelNo = Me.RadioButtonCH2.TabIndex
+        ElseIf Me.RadioButtonCH3.Checked Then
+            Me.SelectChannelNo = Me.RadioButtonCH3.TabIndex
+        End If
+        
+        ' An empty path leaves DialogResult unset, so Close makes ShowDialog return Cancel.
+        If strIniFilePath.Length > 0 Then
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        End If
+
+        Me.Close()
+
+    End Sub
+
+End Class
