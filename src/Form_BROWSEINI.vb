@@ -31,9 +31,12 @@ Public Class Form_BROWSEINI
             Me.SelectChannelNo = Me.RadioButtonCH3.TabIndex
         End If
         
-        ' An empty path leaves DialogResult unset, so Close makes ShowDialog return Cancel.
+        ' An empty path returns Cancel. It is set here, as the dialog may still hold OK from the
+        ' last time it was shown.
         If strIniFilePath.Length > 0 Then
             Me.DialogResult = Windows.Forms.DialogResult.OK
+        Else
+            Me.DialogResult = Windows.Forms.DialogResult.Cancel
         End If
 
         Me.Close()
