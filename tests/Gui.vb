@@ -68,10 +68,14 @@ Friend Module Gui
 
     ' Starts the program, agrees to the licence and opens the channel with the settings file.
     Friend Function Start(ByVal ini As String, Optional ByVal channel As Integer = 0) As Form_FV_GP440_CONTGRABSAMPLE
-        Answer("dialogLicence", Sub(f) Click(f, "ButtonAgree"))
+        AgreeToLicence()
         Answer("Form_BROWSEINI", Sub(f) Settings(f, ini, channel))
         Return Show()
     End Function
+
+    Friend Sub AgreeToLicence()
+        Answer("dialogLicence", Sub(f) Click(f, "ButtonAgree"))
+    End Sub
 
     Friend Sub Settings(ByVal dialog As Form, ByVal ini As String, ByVal channel As Integer)
         Find(Of TextBox)(dialog, "TextBoxPath").Text = ini

@@ -20,9 +20,8 @@ Public Class JobTests
         Pump(Function() Text(main, "ButtonGrabContinue") = "Grab Continue")
     End Sub
 
-    <Fact>
-    Public Sub Start_LicenceComesFirst_DisagreeClosesWithNoChannel()
-        Answer("dialogLicence", Sub(f) Click(f, "ButtonDisagree"))
+    ' Shows the program and checks that it ends with no channel opened and no other dialog.
+    Private Shared Sub ShowAndExpectTheEnd()
         Dim main = Show()
         Pump(Function() main.IsDisposed)
         Assert.False(Board(main).IsOpen)
@@ -30,10 +29,16 @@ Public Class JobTests
     End Sub
 
     <Fact>
+    Public Sub Start_LicenceComesFirst_DisagreeClosesWithNoChannel()
+        Answer("dialogLicence", Sub(f) Click(f, "ButtonDisagree"))
+        ShowAndExpectTheEnd()
+    End Sub
+
+    <Fact>
     Public Sub Settings_BrowseAndChannelOpenTheFile_EmptyPathCloses()
         Dim path As String = Ini("Trigger=2", "ExposureTime=700")
         Dim browsed As String = Nothing
-        Answer("dialogLicence", Sub(f) Click(f, "ButtonAgree"))
+        AgreeToLicence()
         Answer("Form_BROWSEINI", Sub(f) f.BeginInvoke(New Action(Sub() Click(f, "ButtonBrowse"))))
         Answer("DialogForm", Sub(f) ChooseFile(f, path))
         Answer("Form_BROWSEINI", Sub(f)
@@ -49,12 +54,9 @@ Public Class JobTests
             Assert.Equal(700D, Find(Of NumericUpDown)(main, "NumericUpDownExposure").Value)
         End Using
 
-        Answer("dialogLicence", Sub(f) Click(f, "ButtonAgree"))
+        AgreeToLicence()
         Answer("Form_BROWSEINI", Sub(f) Settings(f, "", 0))
-        Dim closed = Show()
-        Pump(Function() closed.IsDisposed)
-        Assert.False(Board(closed).IsOpen)
-        Assert.Empty(Messages)
+        ShowAndExpectTheEnd()
     End Sub
 
     <Fact>
