@@ -16,7 +16,6 @@ Namespace Forms
         Inherits ScrollableControl
 
         Private m_image As CFviImage
-        Private m_enableScrollBar As Boolean
 
         Public Property Display As New CFviDisplay
         Public Property EnableMouseGrip As Boolean
@@ -41,10 +40,9 @@ Namespace Forms
         ' Scroll bars show where the zoomed image is larger than the view.
         Public Property EnableScrollBar As Boolean
             Get
-                Return m_enableScrollBar
+                Return AutoScroll
             End Get
             Set(ByVal value As Boolean)
-                m_enableScrollBar = value
                 AutoScroll = value
             End Set
         End Property
