@@ -15,6 +15,12 @@ Public Class JobTests
         Find(Of TextBox)(main, name).Text = value
     End Sub
 
+    ' Capture number 0: Grab Continue runs until Stop.
+    Private Shared Sub StartEndlessCapture(ByVal main As Form)
+        SetText(main, "TextBoxCaptureNumber", "0")
+        Click(main, "ButtonGrabContinue")
+    End Sub
+
     Private Shared Sub GrabContinueUntilDone(ByVal main As Form)
         Click(main, "ButtonGrabContinue")
         Pump(Function() Text(main, "ButtonGrabContinue") = "Grab Continue")
@@ -85,8 +91,7 @@ Public Class JobTests
             Assert.Equal("10", Text(main, "TextBoxFrame"))
             Assert.True(Find(Of Control)(main, "ButtonGrabOne").Enabled)
 
-            SetText(main, "TextBoxCaptureNumber", "0")
-            Click(main, "ButtonGrabContinue")
+            StartEndlessCapture(main)
             Pump(Function() CInt(Text(main, "TextBoxFrame")) > 12)
             Assert.Equal("Stop", Text(main, "ButtonGrabContinue"))
             Click(main, "ButtonGrabContinue")
@@ -155,8 +160,7 @@ Public Class JobTests
     <Fact>
     Public Sub Reload_StopsUnlocksAndReopensWithTheNewFile()
         Using main = Start(Sample)
-            SetText(main, "TextBoxCaptureNumber", "0")
-            Click(main, "ButtonGrabContinue")
+            StartEndlessCapture(main)
             Answer("Form_BROWSEINI", Sub(f) Settings(f, Ini("Width=160", "Height=120", "Trigger=2", "ExposureTime=700"), 1))
             Click(main, "ButtonReLoadIni")
             Dim video = Board(main)
@@ -234,8 +238,7 @@ Public Class JobTests
     <Fact>
     Public Sub Close_StopsUnlocksAndClosesTheChannel()
         Dim main = Start(Sample)
-        SetText(main, "TextBoxCaptureNumber", "0")
-        Click(main, "ButtonGrabContinue")
+        StartEndlessCapture(main)
         main.Close()
         Dim video = Board(main)
         Assert.Equal(0, video.ContinuousGrab.GrabStatus())
