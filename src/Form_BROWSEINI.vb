@@ -7,9 +7,8 @@ Public Class Form_BROWSEINI
 
         Me.OpenFileDialog1.Filter = "iniファイル(*.ini;)|*.ini;"
         Me.OpenFileDialog1.DefaultExt = "*.INI"
-        Me.OpenFileDialog1.ShowDialog()
-
-        If Me.OpenFileDialog1.FileNames.Length > 0 Then
+        ' A cancelled choice leaves the path as it is; FileNames would still hold the last choice.
+        If Me.OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso Me.OpenFileDialog1.FileNames.Length > 0 Then
             Me.TextBoxPath.Text = Me.OpenFileDialog1.FileName
         End If
 

@@ -43,15 +43,24 @@ Public Class JobTests
     <Fact>
     Public Sub Settings_BrowseAndChannelOpenTheFile_EmptyPathCloses()
         Dim path As String = Ini("Trigger=2", "ExposureTime=700")
+        Dim picked As String = Nothing
         Dim browsed As String = Nothing
         AgreeToLicence()
         Answer("Form_BROWSEINI", Sub(f) f.BeginInvoke(New Action(Sub() Click(f, "ButtonBrowse"))))
-        Answer("DialogForm", Sub(f) ChooseFile(f, path))
+        Answer("DialogForm", Sub(f) ChooseFile(f, Sample))
+        ' A path typed after an earlier choice stays when Browse is cancelled.
+        Answer("Form_BROWSEINI", Sub(f)
+                                     picked = Text(f, "TextBoxPath")
+                                     Find(Of TextBox)(f, "TextBoxPath").Text = path
+                                     f.BeginInvoke(New Action(Sub() Click(f, "ButtonBrowse")))
+                                 End Sub)
+        Answer("DialogForm", Sub(f) f.DialogResult = DialogResult.Cancel)
         Answer("Form_BROWSEINI", Sub(f)
                                      browsed = Text(f, "TextBoxPath")
                                      Settings(f, browsed, 2)
                                  End Sub)
         Using main = Show()
+            Assert.Equal(Sample, picked)
             Assert.Equal(path, browsed)
             Dim video = Board(main)
             Assert.True(video.IsOpen)
