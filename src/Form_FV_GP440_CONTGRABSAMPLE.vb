@@ -216,9 +216,9 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
 
                 m_Images.Clear()
 
-                ' The loop bound is inclusive. A lock count of 4 allocates 5 images (indices 0 to
-                ' 4), while MemoryLock below receives 4.
-                For iCnt = 0 To NumericUpDownLockImgNum.Value
+                ' One image for each locked buffer: a lock count of 4 allocates indices 0 to 3,
+                ' the same count that MemoryLock below receives.
+                For iCnt = 0 To NumericUpDownLockImgNum.Value - 1
                     m_Images.Add(New CFviImage)
                     Call m_video.ChangeImageSize(m_Images(iCnt))
                 Next

@@ -95,7 +95,7 @@ Public Class JobTests
             For Each name As String In {"ButtonGrabOne", "ComboBoxBinarize", "NumericUpDownLockImgNum", "ComboBoxTrigger"}
                 Assert.False(Find(Of Control)(main, name).Enabled, name)
             Next
-            Assert.Equal(4, Board(main).ContinuousGrab.Images.Count)
+            Assert.Equal(3, Board(main).ContinuousGrab.Images.Count)
             Pump(Function() Text(main, "ButtonGrabContinue") = "Grab Continue")
             Assert.Equal("10", Text(main, "TextBoxFrame"))
             Assert.True(Find(Of Control)(main, "ButtonGrabOne").Enabled)
@@ -117,6 +117,12 @@ Public Class JobTests
             SetText(main, "TextBoxCaptureNumber", "3")
             GrabContinueUntilDone(main)
             Dim images = Board(main).ContinuousGrab.Images.ToArray()
+            ' Raised after the grab, the lock count browses past the locked buffers and the view stays.
+            SetValue(main, "NumericUpDownLockImgNum", 4)
+            Click(main, "ButtonLeft")
+            Assert.Equal("3", Text(main, "TextBoxBufImgIndex"))
+            Assert.Same(images(2), View(main).Image)
+            SetValue(main, "NumericUpDownLockImgNum", 3)
 
             Click(main, "ButtonLeft")
             Assert.Equal("2", Text(main, "TextBoxBufImgIndex"))
