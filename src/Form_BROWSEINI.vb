@@ -8,7 +8,7 @@ Public Class Form_BROWSEINI
         Me.OpenFileDialog1.Filter = "iniファイル(*.ini;)|*.ini;"
         Me.OpenFileDialog1.DefaultExt = "*.INI"
         ' A cancelled choice leaves the path as it is; FileNames would still hold the last choice.
-        If Me.OpenFileDialog1.ShowDialog() = DialogResult.OK AndAlso Me.OpenFileDialog1.FileNames.Length > 0 Then
+        If Me.OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Me.TextBoxPath.Text = Me.OpenFileDialog1.FileName
         End If
 

@@ -51,7 +51,7 @@ Public Class JobTests
         ' A path typed after an earlier choice stays when Browse is cancelled.
         Answer("Form_BROWSEINI", Sub(f)
                                      picked = Text(f, "TextBoxPath")
-                                     Find(Of TextBox)(f, "TextBoxPath").Text = path
+                                     SetText(f, "TextBoxPath", path)
                                      f.BeginInvoke(New Action(Sub() Click(f, "ButtonBrowse")))
                                  End Sub)
         Answer("DialogForm", Sub(f) f.DialogResult = DialogResult.Cancel)
