@@ -289,19 +289,19 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
             If m_flgFreerun = True Then
                 ' Polling goes on while fewer frames than requested have arrived. A capture number
                 ' of 0 never ends it here, so only the Stop button does.
-                If (CDbl(TextBoxCaptureNumber.Text) > m_Video.ContinuousGrab.QueryCaptureNo.TotalFrameCount) Or (CDbl(TextBoxCaptureNumber.Text) = 0) Then
+                If (CDbl(TextBoxCaptureNumber.Text) > m_video.ContinuousGrab.QueryCaptureNo.TotalFrameCount) Or (CDbl(TextBoxCaptureNumber.Text) = 0) Then
                     ' The timer is halted while the view is updated and started again at the end
                     ' of this branch.
                     Timer1.Stop()
 
                     ' 現在のキャプチャーステイタスをGET
-                    TextBoxFrame.Text = m_Video.ContinuousGrab.QueryCaptureNo.TotalFrameCount
+                    TextBoxFrame.Text = m_video.ContinuousGrab.QueryCaptureNo.TotalFrameCount
 
                     ' イメージ更新
-                    CFviImageView1.Image = m_Images(m_Video.ContinuousGrab.QueryCaptureNo.LastFrameNo)
+                    CFviImageView1.Image = m_Images(m_video.ContinuousGrab.QueryCaptureNo.LastFrameNo)
                     CFviImageView1.Refresh()
 
-                    tmp = m_Video.ContinuousGrab.GrabStatus()
+                    tmp = m_video.ContinuousGrab.GrabStatus()
 
                     '  インターバルセット
                     Timer1.[Start]()
@@ -310,11 +310,11 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
                     Timer1.[Stop]()
                     ' 指定枚数撮れたらループ脱出
                     '//// Grab動画の枚数
-                    TextBoxFrame.Text = m_Video.ContinuousGrab.QueryCaptureNo.TotalFrameCount
+                    TextBoxFrame.Text = m_video.ContinuousGrab.QueryCaptureNo.TotalFrameCount
 
                     ' イメージ更新
                     '//// 取得した画像をピクチャーボックスに表示
-                    CFviImageView1.Image = m_Images(m_Video.ContinuousGrab.QueryCaptureNo.LastFrameNo)
+                    CFviImageView1.Image = m_Images(m_video.ContinuousGrab.QueryCaptureNo.LastFrameNo)
                     CFviImageView1.Refresh()
 
 
@@ -421,12 +421,12 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
 
         Try
             If m_flgVideoOpened = True Then
-                m_Video.Trigger = ComboBoxTrigger.SelectedIndex
+                m_video.Trigger = ComboBoxTrigger.SelectedIndex
                 ' Each trigger change blocks the UI for 350 ms.
                 Threading.Thread.Sleep(350)
             End If
         Catch ex As Exception
-            intErr = m_Video.ErrorCode
+            intErr = m_video.ErrorCode
 
             MessageBox.Show("ErrorCode= " & intErr.ToString, "Error", _
              MessageBoxButtons.OK, _
@@ -441,10 +441,10 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
 
         Try
             If (m_flgVideoOpened = True) Then
-                m_Video.ExposureTime = CUInt(NumericUpDownExposure.Value)
+                m_video.ExposureTime = CUInt(NumericUpDownExposure.Value)
             End If
         Catch ex As Exception
-            intErr = m_Video.ErrorCode
+            intErr = m_video.ErrorCode
 
             MessageBox.Show("ErrorCode= " & intErr.ToString, "Error", _
              MessageBoxButtons.OK, _
@@ -460,15 +460,15 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
         Try
             If (m_flgVideoOpened = True) Then
 
-                Dim binarizeData As CFviVideoBinarize = m_Video.Binarize
+                Dim binarizeData As CFviVideoBinarize = m_video.Binarize
 
                 ' The control limits the threshold to 0 to 255.
                 binarizeData.Threshold = CUInt(NumericUpDownThreshold.Value)
-                m_Video.Binarize = binarizeData
+                m_video.Binarize = binarizeData
 
             End If
         Catch ex As Exception
-            intErr = m_Video.ErrorCode
+            intErr = m_video.ErrorCode
             MessageBox.Show("ErrorCode : " & intErr.ToString, "Error", _
              MessageBoxButtons.OK, _
             MessageBoxIcon.Error)
@@ -486,14 +486,14 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
                 Call fnStopFreerun()
             End If
 
-            If m_Video.ContinuousGrab.IsMemoryLocked = True Then
-                m_Video.ContinuousGrab.MemoryUnlock()
+            If m_video.ContinuousGrab.IsMemoryLocked = True Then
+                m_video.ContinuousGrab.MemoryUnlock()
             End If
 
             Call fnSetIniFile()
 
         Catch ex As Exception
-            intErr = m_Video.ErrorCode
+            intErr = m_video.ErrorCode
             MessageBox.Show("ErrorCode= " & intErr.ToString, "Error", _
              MessageBoxButtons.OK, _
             MessageBoxIcon.Error)
