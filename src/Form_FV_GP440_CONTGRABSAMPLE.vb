@@ -90,9 +90,6 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
     '//// カメラチャンネルのセット
     Private Sub fnSetIniFile()
 
-        Dim dlg As New Form_BROWSEINI
-
-
         If Form_BROWSEINI.ShowDialog(Me) = DialogResult.OK Then
 
             m_strIniFilePath = Form_BROWSEINI.strIniFilePath
@@ -170,12 +167,12 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
             m_video.ContinuousGrab.GrabSync(1)
 
             ' 処理時間　表示
-            meastime = m_timer.[Stop]()
+            meastime = m_timer.Stop()
             ' The time shown is in ms with three decimals, for example 12.3456 shows as "12.346".
-            TextBoxTime.Text = (meastime.ToString("0.000"))
+            TextBoxTime.Text = meastime.ToString("0.000")
 
             ' イメージ更新
-            CFviImageView1.Image = m_Images(CInt(m_video.ContinuousGrab.QueryCaptureNo.LastFrameNo))
+            CFviImageView1.Image = m_Images(m_video.ContinuousGrab.QueryCaptureNo.LastFrameNo)
             CFviImageView1.Refresh()
 
         Catch ex As Exception
@@ -283,8 +280,6 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
     ' キャプチャータイマー
     Private Sub Timer1Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
 
-        Dim tmp As Integer
-
         Try
             If m_flgFreerun = True Then
                 ' Polling goes on while fewer frames than requested have arrived. A capture number
@@ -301,13 +296,13 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
                     CFviImageView1.Image = m_Images(m_video.ContinuousGrab.QueryCaptureNo.LastFrameNo)
                     CFviImageView1.Refresh()
 
-                    tmp = m_video.ContinuousGrab.GrabStatus()
+                    m_video.ContinuousGrab.GrabStatus()
 
                     '  インターバルセット
-                    Timer1.[Start]()
-                    m_timer.[Start]()
+                    Timer1.Start()
+                    m_timer.Start()
                 Else
-                    Timer1.[Stop]()
+                    Timer1.Stop()
                     ' 指定枚数撮れたらループ脱出
                     '//// Grab動画の枚数
                     TextBoxFrame.Text = m_video.ContinuousGrab.QueryCaptureNo.TotalFrameCount
@@ -516,10 +511,10 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
 
         If dlog.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
             Try
-                FVIL.File.[Function].SaveImageFile(dlog.FileName, CFviImageView1.Image)
+                FVIL.File.Function.SaveImageFile(dlog.FileName, CFviImageView1.Image)
             Catch ex As FVIL.CFviException
                 Dim txt As String = String.Format("ライブラリが例外を発行しました。code={0} func={1}", ex.ErrorCode, ex.Function)
-                Select Case (ex.ErrorCode)
+                Select Case ex.ErrorCode
                     Case 21, 12
                         txt &= ControlChars.CrLf & "サポートされていない画像オブジェクトです。"
                         txt &= ControlChars.CrLf & "Raw 形式で保存してください。"
@@ -544,14 +539,14 @@ Public Class Form_FV_GP440_CONTGRABSAMPLE
 
     Private Sub ButtonPlus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonPlus.Click
         Dim mag As Double = CFviImageView1.Display.Magnification
-        mag += (0.5)
+        mag += 0.5
         CFviImageView1.Display.Magnification = mag
         CFviImageView1.Refresh()
     End Sub
 
     Private Sub ButtonMinus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonMinus.Click
         Dim mag As Double = CFviImageView1.Display.Magnification
-        mag -= (0.5)
+        mag -= 0.5
         ' The zoom moves in steps of 0.5 with a floor of 0.1. From 1.0 it goes to 0.5 and then to
         ' 0.1, and from 0.1 "+" gives 0.6.
         If mag <= 0.0 Then
